@@ -1,20 +1,21 @@
 ''' <summary>
 ''' Edits the single parameter named by frmMain.mData.ChangeParameter for the motor selected when
-''' this form is created.
+''' this form is loaded.
 ''' </summary>
 Public Class frmChngParameter
 
     Private SetCommand As String
     ''' <summary>
-    ''' Built once, when the form instance is created, from the motor selected at that moment. For
-    ''' example, motor 10 gives ":A" and motor 1 gives ":1".
+    ''' Built on each Load, from the motor selected at that moment, since a closed dialog is reused.
+    ''' For example, address 10 gives ":A" and address 1 gives ":1".
     ''' </summary>
-    Private Mot As String = ":" & Hex(frmMain.mData.SelectMotor)
+    Private Mot As String
 
     Private Sub ChngParameter_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Initialize the form based on what parameters need to be changed
         SetCommand = frmMain.mData.ChangeParameter
+        Mot = ":" & Hex(frmMain.mData.SelectMotor)
 
         ' SetCommand must be set before any text is loaded. Each assignment to txtInputParam.Text
         ' raises TextChanged, which clamps according to SetCommand. If the name matches no case,

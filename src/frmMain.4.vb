@@ -295,6 +295,8 @@ Partial Public Class frmMain
             ' except the no-reply path.
             Me.btnTestConnection.Enabled = False
             Dim i As Integer = 0
+            ' Cleared so the test reports no motors unless a reply to this RDS sets it again.
+            mData.MasterRDSOK = False
             'Disable motor radio buttons 
             For i = 0 To 15
                 Motors(i).Enabled = False
@@ -310,8 +312,6 @@ Partial Public Class frmMain
             Loop
             Motors(0).Enabled = True
             Me.numSlaves.Value = mData.RDSmotors
-            ' MasterRDSOK is cleared only at form load. A later test with no reply still passes if
-            ' an earlier one succeeded.
             If mData.MasterRDSOK = False Then
                 MsgBox("No Motors Connected.  Please check cables, power, serial port.")
             ElseIf mData.RDSmotors <> 0 Then
@@ -320,7 +320,7 @@ Partial Public Class frmMain
                 Me.btnTestConnection.Enabled = True
                 Me.lblMotorsConnected.Text = "Motors Connected: 1"
                 tssMotorSelected.Text = "Motor Selected: Motor 1"
-                mData.SelectMotor = 1
+                mData.SelectMotor = 0
                 rbMotor1.Checked = True
                 GetMotorSettings()
                 ReadSetPoints()

@@ -78,7 +78,7 @@ Partial Public Class frmMain
             If Asc(e.KeyChar) = 13 Then
                 If Len(txtVelocitySet.Text) Then
                     Vel = Val(txtVelocitySet.Text)
-                    If Vel > 65536 Then
+                    If Vel > 65535 Then
                         MsgBox("Maximum Velocity Value is 65535", MsgBoxStyle.OkOnly)
                         Exit Sub
                     ElseIf Vel < 0 Then
@@ -102,7 +102,7 @@ Partial Public Class frmMain
             If Asc(e.KeyChar) = 13 Then
                 If Len(txtAccelerationSet.Text) Then
                     Acc = Val(txtAccelerationSet.Text)
-                    If Acc > 65536 Then
+                    If Acc > 65535 Then
                         MsgBox("Maximum Velocity Value is 65535", MsgBoxStyle.OkOnly)
                         Exit Sub
                     ElseIf Acc < 0 Then
@@ -347,9 +347,8 @@ Partial Public Class frmMain
             RxString = SerialPort1.ReadLine
             MsgSent = False
             If SlavePoll Then
-                ' The second character is the slave address, e.g. ":3..." marks SlaveCount(3).
-                ' Only a decimal digit converts; anything else throws into the handler below.
-                RxSlave = CByte(Mid(RxString, 2, 1))
+                ' The second character is the slave address in hex, e.g. ":B..." marks SlaveCount(11).
+                RxSlave = CByte("&H" & Mid(RxString, 2, 1))
                 SlaveCount(RxSlave) = 1
             ElseIf InStr(RxString, "!") Then
                 SetRxLED(Color.Cyan)

@@ -7,13 +7,14 @@ Public Class frmParaBtn
     Dim btnIndex As Integer
     Dim SetCommand As String
     ''' <summary>
-    ''' Built when the form is constructed, not on Load, so it keeps the motor selected at that
-    ''' moment. Hex gives the number without leading zeros, e.g. motor 10 becomes ":A".
+    ''' Built on each Load, since a closed dialog is reused, from the motor selected at that
+    ''' moment. Hex gives the number without leading zeros, e.g. address 10 becomes ":A".
     ''' </summary>
-    Dim Mot As String = ":" & Hex(frmMain.mData.SelectMotor)
+    Dim Mot As String
 
     Private Sub ParaBtn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetCommand = frmMain.mData.ChangeParameter
+        Mot = ":" & Hex(frmMain.mData.SelectMotor)
         ' Must run before the loop below, or every Btns entry is Nothing.
         BtnArray()
 
@@ -245,8 +246,7 @@ Public Class frmParaBtn
             End Select
             ' If SetCommand matched no case, an empty string is queued here.
             frmMain.mData.TxQueue.Enqueue(Pacmd)            'put parameter change command in tx queue
-            ' The read-back is queued only for a nonzero motor. This reads SelectMotor now, while
-            ' Mot holds the value from form construction.
+            ' The read-back is queued only for a nonzero motor.
             If frmMain.mData.SelectMotor <> 0 Then
                 frmMain.mData.TxQueue.Enqueue(Gacmd)        'put get parameter command in tx queue
             End If
