@@ -53,7 +53,12 @@ Public Module Ui
     ''' </summary>
     Private Function Fresh() As frmMain
         Dim main As frmMain = WindowsApplication1.My.MyProject.Forms.frmMain
-        If Not main.Visible Then main.Show()
+        If Not main.Visible Then
+            main.Show()
+            ' The launcher ties the bindings of a new form within its 300 ms scan.
+            Dim shown As Date = Now
+            WaitFor(Function() (Now - shown).TotalMilliseconds > 500)
+        End If
         main.TabControl1.SelectedTab = main.TabPage1
         If main.SerialPort1.IsOpen Then main.btnOpenPort.PerformClick()
         main.rbMotor1.Checked = True
