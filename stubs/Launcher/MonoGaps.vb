@@ -56,6 +56,8 @@ Public Module MonoGaps
                         End If
                     Catch ex As InvalidOperationException
                         ' the port was closed meanwhile
+                    Catch ex As IO.IOException
+                        ' the far end of the pseudo-terminal went away: nothing waits
                     End Try
                 Next
                 If scan AndAlso f.IsHandleCreated AndAlso Not f.IsDisposed Then
