@@ -38,8 +38,7 @@ Public Module Ui
         Dim uiThread As New Threading.Thread(
             Sub()
                 Marshal = New Control()
-                Marshal.CreateControl()
-                Dim handle As IntPtr = Marshal.Handle
+                Dim handle As IntPtr = Marshal.Handle ' makes the window that Invoke posts to
                 ready.Set()
                 Application.Run()
             End Sub) With {.IsBackground = True}
