@@ -200,12 +200,9 @@ Public Class frmChngParameter
                     txtInputParam.Text = 100
                 End If
 
-            ' An empty box or any partial entry below 32 is replaced at once. For example, typing
-            ' "5" becomes "32".
+            ' The minimum of 32 is applied on Change, so that partial entries such as "1" of "100"
+            ' can be typed.
             Case "lblLoadError"
-                If Val(txtInputParam.Text) < 32 Then
-                    txtInputParam.Text = 32
-                End If
                 If Val(txtInputParam.Text) > 65535 Then
                     txtInputParam.Text = 65535
                 End If
@@ -276,6 +273,7 @@ Public Class frmChngParameter
                     rx_cmd = Mot & "RDE"
 
                 Case "lblLoadError"
+                    If Val(txtInputParam.Text) < 32 Then txtInputParam.Text = 32
                     tx_cmd = Mot & "SDL" & txtInputParam.Text
                     rx_cmd = Mot & "RDL"
 

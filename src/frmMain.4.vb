@@ -291,8 +291,7 @@ Partial Public Class frmMain
     Private Sub btnTestConnection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTestConnection.Click
         Try
             ' The button stays disabled during the DoEvents wait so a second click cannot start
-            ' another test inside this one. Every path that finishes the test turns it back on,
-            ' except the no-reply path.
+            ' another test inside this one. Every path that finishes the test turns it back on.
             Me.btnTestConnection.Enabled = False
             Dim i As Integer = 0
             ' Cleared so the test reports no motors unless a reply to this RDS sets it again.
@@ -314,6 +313,7 @@ Partial Public Class frmMain
             Me.numSlaves.Value = mData.RDSmotors
             If mData.MasterRDSOK = False Then
                 MsgBox("No Motors Connected.  Please check cables, power, serial port.")
+                Me.btnTestConnection.Enabled = True
             ElseIf mData.RDSmotors <> 0 Then
                 PollSlaves()
             Else

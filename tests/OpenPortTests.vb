@@ -31,6 +31,23 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
+    Public Sub Job3_a_test_with_the_cable_pulled_says_no_motors_and_can_be_run_again()
+        OnUi(Sub(main)
+                 OpenPort(main, 2)
+                 TestConnection(main)
+                 PullCable()
+                 Dim told As Boolean
+                 WhenShown(Of Form)(Sub(box)
+                                        told = True
+                                        box.Close()
+                                    End Sub, "MessageBoxForm")
+                 main.btnTestConnection.PerformClick()
+                 Assert.True(told)
+                 Assert.True(main.btnTestConnection.Enabled)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Job4_change_number_of_slaves_sets_the_count_the_master_reports()
         OnUi(Sub(main)
                  OpenPort(main, 2)
@@ -109,6 +126,30 @@ Public Class OpenPortTests
                                                     dialog.btnParamChange.PerformClick()
                                                 End Sub)
                  Raise(main.lblRunCurrent, "OnClick", EventArgs.Empty)
+                 Settle(main)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Job13_a_load_error_is_typed_digit_by_digit_and_raised_to_its_minimum_on_change()
+        OnUi(Sub(main)
+                 OpenPort(main, 2)
+                 main.mData.SelectMotor = 2
+                 Dim change = Sub(typed As String)
+                                  WhenShown(Of frmChngParameter)(Sub(dialog)
+                                                                     dialog.txtInputParam.Clear()
+                                                                     For Each digit As Char In typed
+                                                                         dialog.txtInputParam.AppendText(digit)
+                                                                     Next
+                                                                     dialog.btnParamChange.PerformClick()
+                                                                 End Sub)
+                                  Raise(main.lblLoadError, "OnClick", EventArgs.Empty)
+                              End Sub
+                 change("100")
+                 Assert.Equal({":2SDL100", ":2RDL"}, Queued(main))
+                 Settle(main)
+                 change("5")
+                 Assert.Equal({":2SDL32", ":2RDL"}, Queued(main))
                  Settle(main)
              End Sub)
     End Sub

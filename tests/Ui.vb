@@ -12,6 +12,7 @@ Public Module Ui
     Private Marshal As Control
     Private Socat As Process
     Private Slaves As Integer
+    Private Pulled As Boolean
 
     ''' <summary>
     ''' Runs the action on the UI thread and passes on what it throws.
@@ -72,11 +73,12 @@ Public Module Ui
     ''' </summary>
     Public Sub StartController(ByVal count As Integer)
         If Socat IsNot Nothing Then
-            If Slaves = count AndAlso Not Socat.HasExited Then Exit Sub
+            If Slaves = count AndAlso Not Socat.HasExited AndAlso Not Pulled Then Exit Sub
             If Not Socat.HasExited Then Socat.Kill()
             Socat.WaitForExit()
         End If
         Slaves = count
+        Pulled = False
         IO.File.Delete(Port) ' a killed socat leaves its link behind
         Dim standIn As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Ui).Assembly.Location), "MotorController.exe")
         Socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={Port} EXEC:""mono {standIn} {count}""") With {
@@ -88,6 +90,15 @@ Public Module Ui
             probe.WriteLine("RDS")
             probe.ReadLine()
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Stops the stand-in where it stands, as a pulled cable does: nothing answers until the next
+    ''' StartController starts a new one.
+    ''' </summary>
+    Public Sub PullCable()
+        Process.Start("kill", "-STOP " & Socat.Id).WaitForExit()
+        Pulled = True
     End Sub
 
     ''' <summary>
@@ -137,13 +148,14 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Acts on the first shown form of type T once it is up, from inside its ShowDialog.
+    ''' Acts on the first shown form of type T (and of the named type, for a message box's own
+    ''' form) once it is up, from inside its ShowDialog.
     ''' </summary>
-    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+    Public Sub WhenShown(Of T As Form)(ByVal act As Action(Of T), Optional ByVal typeName As String = Nothing)
         Dim poll As New Timer With {.Interval = 20}
         AddHandler poll.Tick,
             Sub()
-                Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                Dim shown As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible AndAlso (typeName Is Nothing OrElse f.GetType().Name = typeName))
                 If shown Is Nothing Then Exit Sub
                 poll.Dispose()
                 act(shown)
