@@ -120,7 +120,7 @@ Public Class frmChngParameter
                     txtInputParam.Text = frmMain.mData.ValueSP9
 
             End Select
-            lblMaxMin.Text = "Max value = 2,147,000"
+            lblMaxMin.Text = "Max value = 2,147,483,647"
         End If
 
         If InStr(SetCommand, "lblWaitSeq") <> 0 Then
@@ -224,8 +224,8 @@ Public Class frmChngParameter
         End Select
 
         If InStr(SetCommand, "lblValueSP") <> 0 Then
-            If Val(txtInputParam.Text) > 2147483648 Then
-                txtInputParam.Text = 2147483648
+            If Val(txtInputParam.Text) > 2147483647 Then
+                txtInputParam.Text = 2147483647
             End If
             If Val(txtInputParam.Text) < -2147483648 Then
                 txtInputParam.Text = -2147483648
@@ -250,6 +250,11 @@ Public Class frmChngParameter
             ' Returning here leaves the dialog open, so the user can retry once the port is open.
             If Not frmMain.SerialPort1.IsOpen Then
                 MsgBox("Serial Port is Closed", MsgBoxStyle.Exclamation, "No Communication")
+                Exit Sub
+            End If
+            ' An empty or non-numeric entry is not sent; the dialog stays open for a correction.
+            If Not IsNumeric(txtInputParam.Text) Then
+                MsgBox("Please enter a number", MsgBoxStyle.Exclamation, lblParamName.Text)
                 Exit Sub
             End If
 

@@ -250,7 +250,7 @@ Partial Public Class frmMain
             Next
             ' set the initial selected index to the first
             ' serial port detected for the serial port
-            Me.cbPorts.SelectedIndex =0
+            If portCount >= 0 Then Me.cbPorts.SelectedIndex = 0
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -530,6 +530,8 @@ Partial Public Class frmMain
             ' The new-position entry is zeroed on every mode change so a value typed for one mode
             ' is not reused in the other.
             txtNewPosition.Text = CStr(0)
+            ' An open graph keeps the axis of the mode it was built for, so it is closed here.
+            If btnShowGraph.Text = "Close Graph" Then btnShowGraph_Click(sender, e)
             btnShowGraph.Text = "Show Graph"
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Position or Velocity")

@@ -11,8 +11,8 @@ Partial Public Class frmMain
     ''' ignored without a message.
     ''' </summary>
     Private Sub txtNewPosition_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewPosition.KeyPress
-        Dim NewPos As Integer
-        Dim Grange As Integer
+        Dim NewPos As Long
+        Dim Grange As Long
 
         Try
 
@@ -20,8 +20,8 @@ Partial Public Class frmMain
                 If Len(txtNewPosition.Text) Then
                     NewPos = Val(txtNewPosition.Text)
                     If mData.IsPosition Then
-                        If NewPos > 2147483648 Then
-                            MsgBox("Maximum Position Value is 2147483648", MsgBoxStyle.OkOnly)
+                        If NewPos > 2147483647 Then
+                            MsgBox("Maximum Position Value is 2147483647", MsgBoxStyle.OkOnly)
                             Exit Sub
                         ElseIf NewPos < -2147483648 Then
                             MsgBox("Minimum Position Value is -2147483648", MsgBoxStyle.OkOnly)

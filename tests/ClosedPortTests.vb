@@ -21,6 +21,7 @@ Public Class ClosedPortTests
                  main.rbMode.Checked = True
                  TypeEnter(main.txtNewPosition, "300")
                  main.rbPosition.Checked = True
+                 WhenShown(Of Form)(Sub(box) box.Close(), "MessageBoxForm")
                  TypeEnter(main.txtNewPosition, "99999999999")
                  Assert.Equal({":0P-500", ":0V300"}, Queued(main))
              End Sub)
