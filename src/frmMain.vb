@@ -44,6 +44,8 @@ Partial Public Class frmMain
     Private MsgSent As Boolean
 #End Region
 
+#Region " Windows Form Designer generated code "
+
     ''' <summary>
     ''' InitializeComponent creates every control and component declared below, and until it returns
     ''' they are Nothing, so any setup that touches them has to come after this call.
@@ -205,5 +207,7 @@ Partial Public Class frmMain
     Friend WithEvents rbHome0 As System.Windows.Forms.RadioButton
     Friend WithEvents btnHome As System.Windows.Forms.Button
     Friend WithEvents tmrComLEDs As System.Windows.Forms.Timer
+
+#End Region
 
 End Class
