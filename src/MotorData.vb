@@ -133,8 +133,8 @@ Public Class MotorData
         Dim InstructionCode As String
         Dim ResponseString As String
         Dim i As Integer
-        Dim SPval As Byte
-        Dim x As Byte
+        Dim InputState As Byte
+        Dim InputNumber As Byte
 
         ' Val returns a Double. Storing a result that does not fit the target type (a negative
         ' EncPosition, or a MotorSP value above 255) throws, and the error lands in the catch
@@ -312,23 +312,23 @@ Public Class MotorData
                 NotifyPropertyChanged("Input4")
 
             ElseIf (Left(InstructionCode, 1) = "I") Then
-                ' x and SPval are converted straight from a character to Byte. A non-digit
-                ' character throws, and the error is shown by the catch. Digits other than 1 to 4
-                ' change nothing.
-                x = Mid(InstructionCode, 2, 1)
-                SPval = Right(InstructionCode, 1)
-                Select Case (x)
+                ' InputNumber and InputState are converted straight from a character to Byte. A
+                ' non-digit character throws, and the error is shown by the catch. Input numbers
+                ' other than 1 to 4 change nothing.
+                InputNumber = Mid(InstructionCode, 2, 1)
+                InputState = Right(InstructionCode, 1)
+                Select Case (InputNumber)
                     Case 1
-                        I1 = SPval
+                        I1 = InputState
                         NotifyPropertyChanged("I1")
                     Case 2
-                        I2 = SPval
+                        I2 = InputState
                         NotifyPropertyChanged("I2")
                     Case 3
-                        I3 = SPval
+                        I3 = InputState
                         NotifyPropertyChanged("I3")
                     Case 4
-                        I4 = SPval
+                        I4 = InputState
                         NotifyPropertyChanged("I4")
                 End Select
 

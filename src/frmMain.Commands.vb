@@ -12,7 +12,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub txtNewPosition_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNewPosition.KeyPress
         Dim NewPos As Long
-        Dim Grange As Long
+        Dim GraphRange As Long
 
         Try
 
@@ -40,7 +40,7 @@ Partial Public Class frmMain
                     If My.Forms.frmGraph.Visible Then My.Forms.frmGraph.Timer1.Enabled = True
 
                     If mData.IsPosition Then
-                        Grange = NewPos
+                        GraphRange = NewPos
                         ' Command format is ":" + hex motor address + letter + decimal value, e.g.
                         ' motor 10, position 500 gives ":AP500".
                         mData.TxQueue.Enqueue(":" & Hex(mData.SelectMotor) & "P" & NewPos)
@@ -48,12 +48,12 @@ Partial Public Class frmMain
                         ' target 2000 the new Maximum is 2200; a target of -2000 below the Minimum
                         ' gives -2200.
                         If NewPos > My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Maximum Then
-                            Grange = Grange + (NewPos * 0.1)
-                            My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Maximum = Grange
+                            GraphRange = GraphRange + (NewPos * 0.1)
+                            My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Maximum = GraphRange
                         End If
                         If NewPos < My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Minimum Then
-                            Grange = Grange + (NewPos * 0.1)
-                            My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Minimum = Grange
+                            GraphRange = GraphRange + (NewPos * 0.1)
+                            My.Forms.frmGraph.LightningChartBasic1.YAxes(0).Minimum = GraphRange
                         End If
                     Else
                         mData.TxQueue.Enqueue(":" & Hex(mData.SelectMotor) & "V" & NewPos)
@@ -399,7 +399,7 @@ Partial Public Class frmMain
     ''' Polling state machine; the Static pointer keeps its step between ticks, and each tick queues
     ''' exactly one read.
     ''' </summary>
-    Private Sub tmrPollTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrComPoll.Tick
+    Private Sub tmrComPoll_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrComPoll.Tick
         'Set Pointer for Poll sequence
         Static tmrPointer As Integer
 
