@@ -266,23 +266,17 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub ChangeParameter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblInitLoadError.Click, lblLoadError.Click, lblVelocitySet.Click, lblAccelerationSet.Click _
     , lblEncCPR.Click, lblRunCurrent.Click, lblHoldCurrent.Click
-        Dim Button As Control
-        Button = CType(sender, Control)
-        Dim ButtonName As String = Button.Name
         If SerialPort1.IsOpen = False Then Exit Sub
 
-        mData.ChangeParameter = ButtonName
+        mData.ChangeParameter = CType(sender, Control).Name
         My.Forms.frmChngParameter.ShowDialog()
     End Sub
 
     Private Sub ParaBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblDecay.Click, lblMicroStep.Click, lblDirection.Click, lblEncIndex.Click, lblInput2.Click _
     , lblInput1.Click, lblInput3.Click, lblInput4.Click, lblOutput1.Click, lblOutput2.Click
-        Dim Button As Control
-        Button = CType(sender, Control)
-        Dim ButtonName As String = Button.Name
         If SerialPort1.IsOpen = False Then Exit Sub
 
-        mData.ChangeParameter = ButtonName
+        mData.ChangeParameter = CType(sender, Control).Name
         My.Forms.frmParaBtn.ShowDialog()
     End Sub
 
@@ -314,11 +308,7 @@ Partial Public Class frmMain
     Private Sub lblMotorSP0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblMotorSP0.Click, lblMotorSP1.Click, lblMotorSP2.Click, lblMotorSP3.Click, lblMotorSP4.Click, lblMotorSP5.Click _
     , lblMotorSP6.Click, lblMotorSP7.Click, lblMotorSP8.Click, lblMotorSP9.Click, lblSpRecSeq0.Click, lblSpRecSeq1.Click, lblSpRecSeq2.Click, lblSpRecSeq3.Click, lblSpRecSeq4.Click _
     , lblSpRecSeq5.Click, lblSpRecSeq6.Click, lblSpRecSeq7.Click, lblSpRecSeq8.Click, lblSpRecSeq9.Click
-        Dim Button As Control
-        Button = CType(sender, Control)
-        Dim ButtonName As String = Button.Name
-
-        mData.ChangeParameter = ButtonName
+        mData.ChangeParameter = CType(sender, Control).Name
         My.Forms.frmMotors.Show()
 
     End Sub
@@ -326,11 +316,7 @@ Partial Public Class frmMain
     Private Sub lblValueSP0_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblWaitSeq2.Click, lblWaitSeq3.Click, lblWaitSeq1.Click, lblWaitSeq4.Click, lblWaitSeq5.Click, lblWaitSeq6.Click, lblWaitSeq7.Click, lblWaitSeq8.Click, lblWaitSeq9.Click _
     , lblWaitSeq0.Click, lblValueSP9.Click, lblValueSP8.Click, lblValueSP7.Click, lblValueSP6.Click, lblValueSP5.Click, lblValueSP4.Click, lblValueSP3.Click, lblValueSP0.Click, lblValueSP2.Click _
     , lblValueSP1.Click
-        Dim Button As Control
-        Button = CType(sender, Control)
-        Dim ButtonName As String = Button.Name
-
-        mData.ChangeParameter = ButtonName
+        mData.ChangeParameter = CType(sender, Control).Name
         My.Forms.frmChngParameter.Show()
     End Sub
 

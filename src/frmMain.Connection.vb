@@ -529,7 +529,7 @@ Partial Public Class frmMain
             End If
             ' The new-position entry is zeroed on every mode change so a value typed for one mode
             ' is not reused in the other.
-            txtNewPosition.Text = CStr(0)
+            txtNewPosition.Text = "0"
             ' An open graph keeps the axis of the mode it was built for, so it is closed here.
             If btnShowGraph.Text = "Close Graph" Then btnShowGraph_Click(sender, e)
             btnShowGraph.Text = "Show Graph"
