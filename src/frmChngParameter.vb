@@ -224,11 +224,11 @@ Public Class frmChngParameter
         End Select
 
         If InStr(SetCommand, "lblValueSP") <> 0 Then
-            If Val(txtInputParam.Text) > 2147483647 Then
-                txtInputParam.Text = 2147483647
+            If Val(txtInputParam.Text) > Integer.MaxValue Then
+                txtInputParam.Text = Integer.MaxValue
             End If
-            If Val(txtInputParam.Text) < -2147483648 Then
-                txtInputParam.Text = -2147483648
+            If Val(txtInputParam.Text) < Integer.MinValue Then
+                txtInputParam.Text = Integer.MinValue
             End If
         End If
 

@@ -16,14 +16,14 @@ Partial Public Class frmMain
 
         Try
 
-            If Asc(e.KeyChar) = 13 Then
+            If e.KeyChar = ControlChars.Cr Then
                 If Len(txtNewPosition.Text) Then
                     NewPos = Val(txtNewPosition.Text)
                     If mData.IsPosition Then
-                        If NewPos > 2147483647 Then
+                        If NewPos > Integer.MaxValue Then
                             MsgBox("Maximum Position Value is 2147483647", MsgBoxStyle.OkOnly)
                             Exit Sub
-                        ElseIf NewPos < -2147483648 Then
+                        ElseIf NewPos < Integer.MinValue Then
                             MsgBox("Minimum Position Value is -2147483648", MsgBoxStyle.OkOnly)
                             Exit Sub
                         End If
@@ -60,7 +60,7 @@ Partial Public Class frmMain
                     End If
 
                 End If
-            ElseIf Asc(e.KeyChar) = 45 Then
+            ElseIf e.KeyChar = "-"c Then
             ElseIf Not Char.IsDigit(e.KeyChar) And Not Char.IsControl(e.KeyChar) Then
                 e.Handled = True
             End If
@@ -75,7 +75,7 @@ Partial Public Class frmMain
     Private Sub txtVelocitySet_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtVelocitySet.KeyPress
         Dim Vel As Integer
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If e.KeyChar = ControlChars.Cr Then
                 If Len(txtVelocitySet.Text) Then
                     Vel = Val(txtVelocitySet.Text)
                     If Vel > 65535 Then
@@ -99,7 +99,7 @@ Partial Public Class frmMain
     Private Sub txtAccelerationSet_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAccelerationSet.KeyPress
         Dim Acc As Integer
         Try
-            If Asc(e.KeyChar) = 13 Then
+            If e.KeyChar = ControlChars.Cr Then
                 If Len(txtAccelerationSet.Text) Then
                     Acc = Val(txtAccelerationSet.Text)
                     If Acc > 65535 Then
