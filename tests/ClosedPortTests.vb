@@ -1,11 +1,11 @@
 ''' <summary>
-''' Jobs of the main form whose commands can be seen in mData.TxQueue with the port closed, where
+''' Actions of the main form whose commands can be seen in mData.TxQueue with the port closed, where
 ''' nothing drains it.
 ''' </summary>
 Public Class ClosedPortTests
 
     <Fact>
-    Public Sub Job1_the_main_window_starts_closed_with_the_ports_listed()
+    Public Sub The_main_window_starts_closed_with_the_ports_listed()
         OnUi(Sub(main)
                  Assert.Equal("Com Port Closed", main.tssComPort.Text)
                  Assert.Equal(My.Computer.Ports.SerialPortNames.ToArray(), main.cbPorts.Items.Cast(Of String)().ToArray())
@@ -14,7 +14,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job7_a_new_target_is_sent_in_the_chosen_mode_and_an_impossible_one_is_refused()
+    Public Sub A_new_target_is_sent_in_the_chosen_mode_and_an_impossible_one_is_refused()
         OnUi(Sub(main)
                  main.rbPosition.Checked = True
                  TypeEnter(main.txtNewPosition, "-500")
@@ -28,7 +28,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job8_velocity_and_acceleration_set_are_sent()
+    Public Sub Velocity_and_acceleration_set_are_sent()
         OnUi(Sub(main)
                  TypeEnter(main.txtVelocitySet, "65535")
                  TypeEnter(main.txtAccelerationSet, "1000")
@@ -37,7 +37,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job9_stops_initialize_and_home_with_the_chosen_type()
+    Public Sub Stops_initialize_and_home_with_the_chosen_type()
         OnUi(Sub(main)
                  main.mData.SelectMotor = 10
                  main.TabControl1.SelectedTab = main.TabPage2
@@ -51,7 +51,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job10_outputs_are_forced_on_and_off()
+    Public Sub Outputs_are_forced_on_and_off()
         OnUi(Sub(main)
                  main.ckbOutput1.Checked = True
                  main.ckbOutput1.Checked = False
@@ -62,7 +62,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job11_the_graph_plots_the_parsed_readings_and_widens_for_a_far_target()
+    Public Sub The_graph_plots_the_parsed_readings_and_widens_for_a_far_target()
         OnUi(Sub(main)
                  main.rbPosition.Checked = True
                  main.TabControl1.SelectedTab = main.TabPage2
@@ -93,7 +93,7 @@ Public Class ClosedPortTests
     End Sub
 
     <Fact>
-    Public Sub Job15_set_point_update_reads_all_ten_set_points_and_sequences()
+    Public Sub Set_point_update_reads_all_ten_set_points_and_sequences()
         OnUi(Sub(main)
                  main.TabControl1.SelectedTab = main.TabPage4
                  main.btnSpUpdate.PerformClick()

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 
 ''' <summary>
-''' Job 18: replies are parsed by MotorData (StartParse, ParseData) into its properties.
+''' Replies are parsed by MotorData (StartParse, ParseData) into its properties.
 ''' </summary>
 Public Class MotorDataTests
 

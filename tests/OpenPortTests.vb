@@ -1,11 +1,11 @@
 ''' <summary>
-''' Jobs that need the serial link: the controller stand-in at the far end of the port, with the
+''' Actions that need the serial link: the controller stand-in at the far end of the port, with the
 ''' launcher raising DataReceived and refreshing the bindings.
 ''' </summary>
 Public Class OpenPortTests
 
     <Fact>
-    Public Sub Job2_open_and_close_the_port()
+    Public Sub Open_and_close_the_port()
         OnUi(Sub(main)
                  OpenPort(main)
                  Assert.Equal(Port & " Open", main.tssComPort.Text)
@@ -19,7 +19,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job3_test_connection_finds_the_master_and_its_slaves()
+    Public Sub Test_connection_finds_the_master_and_its_slaves()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  TestConnection(main)
@@ -31,7 +31,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job3_a_test_with_the_cable_pulled_says_no_motors_and_can_be_run_again()
+    Public Sub A_test_with_the_cable_pulled_says_no_motors_and_can_be_run_again()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  TestConnection(main)
@@ -48,7 +48,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job4_change_number_of_slaves_sets_the_count_the_master_reports()
+    Public Sub Change_number_of_slaves_sets_the_count_the_master_reports()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  TestConnection(main)
@@ -65,7 +65,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job5_selecting_a_motor_reads_its_settings()
+    Public Sub Selecting_a_motor_reads_its_settings()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  TestConnection(main)
@@ -80,7 +80,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job6_the_motor_test_readouts_follow_a_new_position()
+    Public Sub The_motor_test_readouts_follow_a_new_position()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  main.rbPosition.Checked = True
@@ -94,7 +94,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job12_update_settings_fills_the_motor_defaults_labels()
+    Public Sub Update_settings_fills_the_motor_defaults_labels()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  main.TabControl1.SelectedTab = main.TabPage3
@@ -109,7 +109,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job13_a_numeric_setting_is_clamped_changed_and_read_back()
+    Public Sub A_numeric_setting_is_clamped_changed_and_read_back()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  WhenShown(Of frmChngParameter)(Sub(dialog)
@@ -131,7 +131,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job13_a_load_error_is_typed_digit_by_digit_and_raised_to_its_minimum_on_change()
+    Public Sub A_load_error_is_typed_digit_by_digit_and_raised_to_its_minimum_on_change()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  main.mData.SelectMotor = 2
@@ -155,7 +155,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job14_an_option_setting_is_changed_through_its_choices()
+    Public Sub An_option_setting_is_changed_through_its_choices()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  WhenShown(Of frmParaBtn)(Sub(dialog)
@@ -169,7 +169,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job16_a_set_point_value_is_changed_and_read_back()
+    Public Sub A_set_point_value_is_changed_and_read_back()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  main.TabControl1.SelectedTab = main.TabPage4
@@ -184,7 +184,7 @@ Public Class OpenPortTests
     End Sub
 
     <Fact>
-    Public Sub Job17_the_motor_of_a_set_point_and_the_set_point_of_a_sequence_are_changed()
+    Public Sub The_motor_of_a_set_point_and_the_set_point_of_a_sequence_are_changed()
         OnUi(Sub(main)
                  OpenPort(main, 2)
                  main.TabControl1.SelectedTab = main.TabPage4

@@ -1,7 +1,7 @@
 ''' <summary>
-''' The slips of the first commit that gave wrong results (issue 6).
+''' Motors are told apart by their address: 0 for motor 1, then one hex digit for each slave.
 ''' </summary>
-Public Class SlipTests
+Public Class MotorAddressTests
 
     <Fact>
     Public Sub Motors_at_hex_addresses_answer_the_slave_poll()
