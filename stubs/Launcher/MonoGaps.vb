@@ -1,4 +1,4 @@
-' Stand-in for two things that .NET Framework does and Mono does not, kept out of the program's
+' Stand-in for three things that .NET Framework does and Mono does not, kept out of the program's
 ' own code. It runs a Windows Forms program's entry point (the path of its .exe is the first
 ' argument) and, while it runs:
 ' - while bytes wait on an open SerialPort of an open form, it raises that port's DataReceived
